@@ -249,14 +249,14 @@ Public Class MLComponent
         If _layout Is Nothing Then Return ErrNoLayout
         Dim held = Rows()
         If held.Length = 0 Then Return ErrNoData
-        Dim labels As New StringBuilder()
+        Dim fields = Me.Fields(), labels As New StringBuilder()
         ' A tag that the layout does not name, or that can't be read, is left out.
         If HeaderTailSetting Then labels.Append(Tag(HeaderFile))
         For Each row In held
             ' One column more than there are fields is the row's label quantity.
             Dim cols = Split(row, Separator()), qty = 1
-            If cols.Length > Fields().Length AndAlso Not Integer.TryParse(cols(Fields().Length), qty) Then Return ErrValue
-            labels.Append(Label(Fields(), cols, qty))
+            If cols.Length > fields.Length AndAlso Not Integer.TryParse(cols(fields.Length), qty) Then Return ErrValue
+            labels.Append(Label(fields, cols, qty))
         Next
         If HeaderTailSetting Then labels.Append(Tag(TailFile))
         Return SendJob(labels.ToString())
