@@ -3,6 +3,7 @@ Public Class Bench
     Implements IDisposable
 
     Public Shared ReadOnly Samples As String = Path.Combine(Path.GetDirectoryName(GetType(Bench).Assembly.Location), "samples")
+    Public Shared ReadOnly Sample As String = Path.Combine(Samples, "sample.mllayx")
     Public ReadOnly Form As New Form1()
 
     Public Sub New()

@@ -5,7 +5,7 @@ Public Class ControlTests
         bench.Open("LAN:127.0.0.1", protocol)
         bench.Type("StatusID", "5")
         bench.Type("JobName", "TEST")
-        bench.Type("LayoutFile", Path.Combine(Bench.Samples, "sample.mllayx"))
+        bench.Type("LayoutFile", Bench.Sample)
         bench.Type("PrnData", "A" & vbTab & "1" & vbTab & "50")
         Assert.Equal({"Output成功"}, bench.Click("OutputButton"))
         Return bench

@@ -1,5 +1,4 @@
 Public Class LayoutTests
-    Private Shared ReadOnly Sample As String = Path.Combine(Bench.Samples, "sample.mllayx")
     Private Shared ReadOnly Header As String = Path.Combine(Bench.Samples, "header.mllayx")
     Private Shared ReadOnly Missing As String = Path.Combine(Bench.Samples, "missing.mllayx")
 
@@ -13,7 +12,7 @@ Public Class LayoutTests
     <Fact>
     Public Sub LeavingTheLayoutField_ShowsTheTagLayouts()
         Using bench As New Bench()
-            LeaveLayoutField(bench, Sample)
+            LeaveLayoutField(bench, Bench.Sample)
             Assert.Equal(Header, bench.Find("HeaderFile").Text)
             Assert.Equal(Path.Combine(Bench.Samples, "tail.mllayx"), bench.Find("TailFile").Text)
 
@@ -27,7 +26,7 @@ Public Class LayoutTests
     <Fact>
     Public Sub GetInputFields_ListsTheLayoutsFields()
         Using bench As New Bench()
-            bench.Type("LayoutFile", Sample)
+            bench.Type("LayoutFile", Bench.Sample)
             Assert.Equal({"項目数は[2]です。", "入力-1", "価格"}, bench.Click("GetInputFieldsButton"))
             Assert.Equal("0", bench.Result)
 
@@ -43,7 +42,7 @@ Public Class LayoutTests
     <Fact>
     Public Sub GetPrinter_ShowsTheLayoutsPrinter()
         Using bench As New Bench()
-            bench.Type("LayoutFile", Sample)
+            bench.Type("LayoutFile", Bench.Sample)
             Assert.Equal({"プリンタは[Label Printer 305dpi]です。"}, bench.Click("GetPrinter"))
             bench.Type("LayoutFile", "")
             Assert.Equal({"GetPrinterでエラー発生"}, bench.Click("GetPrinter"))
@@ -64,7 +63,7 @@ Public Class LayoutTests
     <Fact>
     Public Sub SetPrnDataFields_FillsTheFieldOfEveryHeldRow()
         Using bench As New Bench()
-            bench.Type("LayoutFile", Sample)
+            bench.Type("LayoutFile", Bench.Sample)
             bench.Click("SetPrnDataButton")
             Assert.Equal({"データ数は[1]です。", "ABC" & vbTab}, bench.Click("GetPrnDataArrayButton"))
             bench.Click("SetPrnDataArrayButton")

@@ -1,5 +1,4 @@
 Public Class OutputTests
-    Private Shared ReadOnly Sample As String = Path.Combine(Bench.Samples, "sample.mllayx")
     Private Shared ReadOnly Target As String = Path.Combine(Path.GetTempPath(), "mlcomponent-output.prn")
 
     ''' <summary>A job as the printer receives it: STX, each command after ESC, ETX.</summary>
@@ -10,7 +9,7 @@ Public Class OutputTests
     ''' <summary>A window with the sample layout, two rows of print data and a 10% tax rate.</summary>
     Private Shared Function SampleBench() As Bench
         Dim bench As New Bench()
-        bench.Type("LayoutFile", Sample)
+        bench.Type("LayoutFile", Bench.Sample)
         bench.Type("PrnData", "りんご" & vbTab & "100" & vbTab & "2" & vbCrLf & "みかん" & vbTab & "250")
         bench.Type("TaxRate", "10")
         bench.Type("LayoutNameCaption", "商品")

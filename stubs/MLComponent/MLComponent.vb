@@ -93,6 +93,10 @@ Public Class MLComponent
         Return _layout.Elements("Field").ToArray()
     End Function
 
+    Private Function FieldNames() As String()
+        Return Fields().Select(Function(f) f.@Name).ToArray()
+    End Function
+
     Private Function Separator() As String
         Return {vbTab, ",", " "}(PrnDataType)
     End Function
@@ -150,7 +154,7 @@ Public Class MLComponent
 
     Public Function GetInputFields(ByRef count As Integer, ByRef names As Object) As Integer
         If _layout Is Nothing Then Return ErrNoLayout
-        names = Fields().Select(Function(f) f.@Name).ToArray()
+        names = FieldNames()
         count = names.Length
         Return OK
     End Function
@@ -171,16 +175,16 @@ Public Class MLComponent
     ''' <summary>Puts value into the named field's column of every held row, or of one new row.</summary>
     Public Function SetPrnDataField(name As String, value As String) As Integer
         If _layout Is Nothing Then Return ErrNoLayout
-        Dim names = Fields().Select(Function(f) f.@Name).ToList()
-        Dim column = names.IndexOf(name)
+        Dim names = FieldNames(), separator = Me.Separator()
+        Dim column = Array.IndexOf(names, name)
         If column < 0 Then Return ErrNoField
         Dim held = Rows()
         If held.Length = 0 Then held = {""}
         For r = 0 To held.Length - 1
-            Dim cols = Split(held(r), Separator())
-            If cols.Length < names.Count Then ReDim Preserve cols(names.Count - 1)
+            Dim cols = Split(held(r), separator)
+            If cols.Length < names.Length Then ReDim Preserve cols(names.Length - 1)
             cols(column) = value
-            held(r) = Join(cols, Separator())
+            held(r) = Join(cols, separator)
         Next
         PrnData = Join(held, vbCrLf)
         Return OK
