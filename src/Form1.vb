@@ -390,9 +390,7 @@ Public Class Form1
         Dim ret As String
         Dim type As Integer = cmbType.SelectedIndex
         Dim length As Integer = 0
-        ' The end character is typed as hex and converted to an ASCII string, so "0D" becomes a
-        ' carriage return.
-        Dim endchar As String = System.Text.Encoding.ASCII.GetString(FromHexString(txtEndChar.Text))
+        Dim endchar As String
         Try
             Dim wk As String = txtLength.Text
             length = CType(wk, Integer)
@@ -407,9 +405,13 @@ Public Class Form1
         MessageList.Items.Clear()
 
         '指定されたキャラクタでデータ受信
-        Dim sendbyteArray As Byte() = FromHexString(txtSendData.Text)
+        Dim sendbyteArray As Byte()
         Dim result
         Try
+            ' The end character is typed as hex and converted to an ASCII string, so "0D" becomes a
+            ' carriage return.
+            endchar = System.Text.Encoding.ASCII.GetString(FromHexString(txtEndChar.Text))
+            sendbyteArray = FromHexString(txtSendData.Text)
             result = MLComponent.SendRawData(type, sendbyteArray, length, endchar)
         Catch ex As Exception
             MessageList.Items.Add("SendRawDataでエラー発生")

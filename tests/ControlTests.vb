@@ -44,6 +44,12 @@ Public Class ControlTests
             Assert.Equal({"SendRawData成功", "取得データは[" & hex & "]です。"}, bench.Click("SendRawDataButton"))
             bench.Pick("cmbType", 2)
             Assert.Equal({"SendRawData成功", "取得データは[" & hex & "]です。"}, bench.Click("SendRawDataButton"))
+
+            bench.Type("txtSendData", "HELLO")
+            Assert.Equal("SendRawDataでエラー発生", bench.Click("SendRawDataButton")(0))
+            bench.Type("txtSendData", "05")
+            bench.Type("txtEndChar", "ZZ")
+            Assert.Equal("SendRawDataでエラー発生", bench.Click("SendRawDataButton")(0))
         End Using
     End Sub
 
