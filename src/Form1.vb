@@ -337,8 +337,7 @@ Public Class Form1
         ' CType throws on non-numeric text. A negative length is thrown into the same Catch, so
         ' both get one message.
         Try
-            Dim wk As String = txtLength.Text
-            length = CType(wk, Integer)
+            length = CType(txtLength.Text, Integer)
             If length < 0 Then Throw New ArgumentException()
         Catch ex As Exception
             MessageBox.Show("バイト数の指定に誤りがあります。", "パラメータエラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -392,8 +391,7 @@ Public Class Form1
         Dim length As Integer = 0
         Dim endchar As String
         Try
-            Dim wk As String = txtLength.Text
-            length = CType(wk, Integer)
+            length = CType(txtLength.Text, Integer)
             If length < 0 Then Throw New ArgumentException()
         Catch ex As Exception
             MessageBox.Show("バイト数の指定に誤りがあります。", "パラメータエラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
