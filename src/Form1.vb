@@ -701,11 +701,11 @@ Public Class Form1
         '検索
         Dim result
         Dim devices(,) As Object
-        Dim authenticateTimeout As Integer = 3 'タイムアウト：3秒
+        Dim searchTimeout As Integer = 3 'タイムアウト：3秒
         MessageList.Items.Add("=====デバイス検索開始=====")
         ' Lets the start message paint before the enumeration call blocks the UI thread.
         Application.DoEvents()
-        result = MLComponent.EnumerateBluetoothDevices(authenticateTimeout)
+        result = MLComponent.EnumerateBluetoothDevices(searchTimeout)
         devices = CType(result, Object(,))
         ' Bounds are read from the array rather than assumed to start at 0. Columns are 0 address,
         ' 1 class of device and 2 friendly name.
