@@ -9,7 +9,7 @@ Public Class Form1
 
     ''' <summary>
     ''' フォームロード
-    ''' (制御清報表示処理用ロジックは、起動時に実行する)
+    ''' (制御情報表示処理用ロジックは、起動時に実行する)
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MLComponent = New SATO.MLComponent.MLComponent
